@@ -1,0 +1,4 @@
+Public Class Form1
+    Inherits Form
+
+End Class
