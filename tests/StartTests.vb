@@ -4,7 +4,6 @@ Public Class StartTests
     Public Sub StartShowsForm1AndSavesSettingsOnceAtExit()
         Dim saves = 0
         AddHandler WindowsApplication1.My.MySettings.Default.SettingsSaving, Sub() saves += 1
-        Dim settings = WindowsApplication1.My.MySettings.Default
         Dim shown As Form = Nothing
         Dim closeShown As EventHandler = Nothing
         closeShown = Sub()
